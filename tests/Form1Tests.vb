@@ -22,7 +22,7 @@ Public Class Form1Tests
 	End Function
 
 	' Presses Process, closes the message box it shows, and waits a bounded time for the
-	' regsvr32 stand-in to record count files.
+	' regsvr32 stand-in to record count files; a count above the expected one waits out the bound.
 	Private Function Process(form As FileRegisterer.Form1, folder As String, count As Integer) As String()
 		Dim registry As String = Path.GetTempFileName()
 		Environment.SetEnvironmentVariable("REGSVR32_REGISTRY", registry)
