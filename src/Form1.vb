@@ -27,9 +27,13 @@ Public Class Form1
 		' "C:\Libs\". Empty text is left empty.
 		If path.LastIndexOf("\") <> (path.Length - 1) Then path &= "\"
 
-		Me.process(path)
+		Try
+			Me.process(path)
 
-		MsgBox("Done!")
+			MsgBox("Done!")
+		Catch ex As Exception
+			MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+		End Try
 	End Sub
 	Sub process(ByVal strPath As String)
 		Dim DirInfo As System.IO.DirectoryInfo

@@ -52,6 +52,8 @@ Public Class Form1Tests
 		Using form As New FileRegisterer.Form1
 			form.Show()
 			Assert.Equal({root & "/a.dll", root & "/b.dll"}, Process(form, root, 3))
+			' A missing folder shows its error instead of ending the program.
+			Assert.Empty(Process(form, root & "\missing", 0))
 		End Using
 	End Sub
 
